@@ -1,10 +1,6 @@
 Imports System.Data.OleDb
 Public Class FormDictionary
-    ''' <summary>
-    ''' The relative Data Source resolves against the process working directory, which is not always
-    ''' the folder of the executable.
-    ''' </summary>
-    Public con As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\Dictionary\Lao.mdb;Persist Security Info=False;"
+    Public con As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\Dictionary\Lao.mdb;Persist Security Info=False;"
 
     Public dataAdapter As OleDbDataAdapter
     Public dataSet As DataSet
