@@ -111,8 +111,9 @@ Public Class FormDictionaryTests
     <Fact>
     Public Sub EscapeClosesTheWindow()
         Dim form = OpenForm()
-        Find(form, "SB").Text = "cat"
-        Raise(Find(form, "SB"), "KeyDown", New KeyEventArgs(Keys.Escape))
+        Dim box = Find(form, "SB")
+        box.Text = "cat"
+        Raise(box, "KeyDown", New KeyEventArgs(Keys.Escape))
         Assert.True(form.IsDisposed)
     End Sub
 
