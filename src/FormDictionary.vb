@@ -97,6 +97,7 @@ Public Class FormDictionary
                 transText.Text = "Could not find - ບໍ່ເຫັນຄໍາສັບທີ່ຄົ້ນຫາ"
             End If
         Catch ex As Exception
+            transText.Text = "Can not Load Dictionary"
         End Try
 
     End Sub

@@ -67,6 +67,12 @@ Public Class FormDictionaryTests
         Using form = OpenForm()
             Assert.Equal({"Could not find - ບໍ່ເຫັນຄໍາສັບທີ່ຄົ້ນຫາ"}, Search(form, "zebra"))
         End Using
+        ' A dictionary file that cannot be read is reported, not shown as an empty result.
+        Using form As New FormDictionary()
+            form.con = form.con.Replace("Lao.mdb", "Missing.mdb")
+            form.Show()
+            Assert.Equal({"Can not Load Dictionary"}, Search(form, "cat"))
+        End Using
     End Sub
 
     <Fact>
