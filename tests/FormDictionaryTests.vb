@@ -1,10 +1,10 @@
 Public Class FormDictionaryTests
 
     ' The window as the program opens it: showing it runs Form1_Load. Under the test host,
-    ' Application.StartupPath is the host's folder, so the dictionary is found beside the program.
-    Private Shared Function OpenForm() As FormDictionary
+    ' Application.StartupPath is the host's folder, so the dictionary file is found beside the program.
+    Private Shared Function OpenForm(Optional ByVal dictionaryFile As String = "Lao.mdb") As FormDictionary
         Dim form As New FormDictionary()
-        form.con = form.con.Replace(Application.StartupPath, AppDomain.CurrentDomain.BaseDirectory)
+        form.con = form.con.Replace(Application.StartupPath, AppDomain.CurrentDomain.BaseDirectory).Replace("Lao.mdb", dictionaryFile)
         form.Show()
         Return form
     End Function
@@ -68,9 +68,7 @@ Public Class FormDictionaryTests
             Assert.Equal({"Could not find - ບໍ່ເຫັນຄໍາສັບທີ່ຄົ້ນຫາ"}, Search(form, "zebra"))
         End Using
         ' A dictionary file that cannot be read is reported, not shown as an empty result.
-        Using form As New FormDictionary()
-            form.con = form.con.Replace("Lao.mdb", "Missing.mdb")
-            form.Show()
+        Using form = OpenForm("Missing.mdb")
             Assert.Equal({"Can not Load Dictionary"}, Search(form, "cat"))
         End Using
     End Sub
