@@ -18,7 +18,7 @@ Public Class FormDictionary
     ''' <summary>
     ''' Escape closes the form even with text typed.
     ''' </summary>
-    Private Sub SB_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SB.KeyDown
+    Private Sub SB_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SB.KeyDown
 
         If e.KeyValue = Keys.Enter Then
             searchWord()
@@ -102,7 +102,7 @@ Public Class FormDictionary
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormDictionary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'load connection and show error msg
         Try
             ' This only builds the connection. Fill opens and closes it around each query.
@@ -156,7 +156,7 @@ Public Class FormDictionary
 
 
     'Close connection
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FormDictionary_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         oledbCon.Close()
 
     End Sub

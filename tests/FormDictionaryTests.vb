@@ -1,6 +1,6 @@
 Public Class FormDictionaryTests
 
-    ' The window as the program opens it: showing it runs Form1_Load. Under the test host,
+    ' The window as the program opens it: showing it runs FormDictionary_Load. Under the test host,
     ' Application.StartupPath is the host's folder, so the dictionary file is found beside the program.
     Private Shared Function OpenForm(Optional ByVal dictionaryFile As String = "Lao.mdb") As FormDictionary
         Dim form As New FormDictionary()
