@@ -169,13 +169,11 @@ Public Class FormDictionary
             ' direction that will be searched.
             If isLao(AscW(SB.Text.Chars(0))) = True Then
                 '' style for lao
-                Dim FontSize As Single = 12
-                GoB.Font = New Font("Phetsarath OT", FontSize, FontStyle.Regular, GraphicsUnit.Point)
+                GoB.Font = New Font("Phetsarath OT", 12, FontStyle.Regular, GraphicsUnit.Point)
                 GoB.Text = "ແປເປັນອັງກິດ"
             Else
                 ' style for eng
-                Dim FontSize As Single = 10
-                GoB.Font = New Font("Microsoft Sans Serif", FontSize, FontStyle.Regular, GraphicsUnit.Point)
+                GoB.Font = New Font("Microsoft Sans Serif", 10, FontStyle.Regular, GraphicsUnit.Point)
                 GoB.Text = "Translate to Lao"
             End If
         Else
